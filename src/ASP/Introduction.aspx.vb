@@ -10,6 +10,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class admin_passwordresetportal_introduction_aspx
         Inherits Global.admin_passwordresetportal_Introduction
+        Implements System.Web.SessionState.IRequiresSessionState
 
         ''' <summary>
         ''' These fields are shared by every instance and request of this page.
