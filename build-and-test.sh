@@ -6,7 +6,7 @@ export PORT=${PORT:-8080}
 dotnet build src/App.vbproj
 ./start.sh &
 site=$!
-trap 'kill $site; wait $site' EXIT
+trap 'kill $site; wait $site || true' EXIT
 tries=0
 until curl -sf -o /dev/null "http://127.0.0.1:$PORT/admin/passwordresetportal/Introduction.aspx"; do
     (( ++tries < 60 )) || { echo "the site did not answer" >&2; exit 1; }
