@@ -30,13 +30,13 @@ Public Class JobTests
         site.Open()
         Dim resource = Encoding.UTF8.GetString(File.ReadAllBytes(Path.Combine(Site.Root, "src", "ASP", "Introduction.aspx.txt")))
         Dim fipsMode = Site.Setting("FIPSMode")
-        Dim script = Regex.Match(site.Body, "<script type=""text/javascript"">\s*(function RequestPasswordResetTrial\(\) \{\s*var FIPSMode = '(.*?)</script>)</head>", RegexOptions.Singleline)
+        Dim script = Regex.Match(site.Body, "<script type=""text/javascript"">\s*(function RequestPasswordResetTrial\(\) \{\s*var FIPSMode = '(.*?))</script></head>", RegexOptions.Singleline)
         Assert.Equal(fipsMode & resource, script.Groups(2).Value & "</script>")
 
         ' Run the block as a browser would, with window.open noted instead of opening anything.
         Dim node As New ProcessStartInfo("node", "-") With {.RedirectStandardInput = True, .RedirectStandardOutput = True, .UseShellExecute = False}
         Using run = Process.Start(node)
-            run.StandardInput.Write(Regex.Replace(script.Groups(1).Value, "</script>$", "") &
+            run.StandardInput.Write(script.Groups(1).Value &
                 "; var window = { open: function (url, name) { console.log(name + ' ' + url); } };" &
                 " console.log(RequestPasswordResetTrial()); DownloadPortalInstaller(); DownloadInstallGuide();")
             run.StandardInput.Close()
