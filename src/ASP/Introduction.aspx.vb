@@ -676,13 +676,9 @@ Namespace ASP
             Dim guideLink As LinkButton
             Dim spacer3 As LiteralControl
             Dim parser As IParserAccessor
-            ' Unit is a structure, so Width keeps its own copy. Reassigning size for Height does
-            ' not change the width already set. Both end up at 100%.
-            Dim size As Unit = New Unit(100.0, UnitType.Percentage)
-            DirectCast(panel, WebControl).Width = size
-            size = New Unit(100.0, UnitType.Percentage)
-            DirectCast(panel, WebControl).Height = size
-            DirectCast(panel, WebControl).CssClass = "mainPanel"
+            panel.Width = New Unit(100.0, UnitType.Percentage)
+            panel.Height = New Unit(100.0, UnitType.Percentage)
+            panel.CssClass = "mainPanel"
             ' The header literal must be added before the image. The image sits inside the title
             ' div that the header opens.
             header = __BuildControl__control12()
